@@ -197,7 +197,7 @@ Public Class Form1
     Private Sub Button2Remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2Remove.Click
         Dim i As Integer
         For i = 0 To ListBox2.SelectedItems.Count - 1
-            ListBox2.Items.Remove(ListBox2.SelectedItems.Item(0))
+            ListBox2.Items.Remove(ListBox2.SelectedItems.Item(ListBox2.SelectedItems.Count - 1))
         Next
     End Sub
     Private Sub Button3Clear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3Clear.Click
@@ -227,7 +227,7 @@ Public Class Form1
         Dim g As Integer
         Dim i2 As Integer
 
-        strOutputPath = TextBox2.Text & "\"
+        strOutputPath = TextBox2.Text & Path.DirectorySeparatorChar
         percent = 100
         prefix = TextBox1.Text
         prefixCheck = "!@#$%^&*()?><~`+=|/.',{}[];:-%_20"
@@ -252,7 +252,7 @@ Public Class Form1
         For j = 0 To ListBox2.Items.Count - 1
             ToolStripProgressBar1.PerformStep()
             strFileName = CType(ListBox2.Items.Item(j), String)
-            strFileName = strOutputPath & prefix & strFileName.Substring(InStrRev(strFileName, "\").ToString)
+            strFileName = strOutputPath & prefix & strFileName.Substring(InStrRev(strFileName, Path.DirectorySeparatorChar).ToString)
             PictureBox1.Image = System.Drawing.Bitmap.FromFile(CType(ListBox2.Items.Item(j), String))
             If PictureBox1.Image.Width > PictureBox1.Image.Height Then
                 ratio = PictureBox1.Image.Width / percent

@@ -5,7 +5,13 @@ Public Class BuyLicense
         Dim objProcess As New System.Diagnostics.Process()
         Dim Path As String = "http://vendor.example/product_info.php?cPath=23&products_id=35"
         objProcess.StartInfo.FileName = Path
-        ' Relies on UseShellExecute defaulting to True so the shell opens the URL in the browser.
+        ' On Windows UseShellExecute's default True lets the shell open the URL in the browser;
+        ' on Unix xdg-open is started with the URL as its argument, as Mono's shell execute does not run it.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            objProcess.StartInfo.UseShellExecute = False
+            objProcess.StartInfo.FileName = "xdg-open"
+            objProcess.StartInfo.Arguments = Path
+        End If
         objProcess.Start()
 
 

@@ -253,6 +253,7 @@ Public Class Form1
             ToolStripProgressBar1.PerformStep()
             strFileName = CType(ListBox2.Items.Item(j), String)
             strFileName = strOutputPath & prefix & strFileName.Substring(InStrRev(strFileName, Path.DirectorySeparatorChar).ToString)
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = System.Drawing.Bitmap.FromFile(CType(ListBox2.Items.Item(j), String))
             If PictureBox1.Image.Width > PictureBox1.Image.Height Then
                 ratio = PictureBox1.Image.Width / percent
@@ -265,6 +266,7 @@ Public Class Form1
             Using g2 As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
                 g2.DrawImage(PictureBox1.Image, 0, 0, bmp.Width, bmp.Height)
             End Using
+            PictureBox1.Image.Dispose()
             PictureBox1.Image = bmp
             bmp.Save(strFileName, System.Drawing.Imaging.ImageFormat.Jpeg)
 

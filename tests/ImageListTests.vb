@@ -77,7 +77,11 @@ Public Class ImageListTests
     <Fact>
     Public Sub ConvertScalesToThePhoneAndSavesJpegsWithTheCleanedPrefix()
         Dim status As New List(Of String)
+        Dim shown As New List(Of Image)
         RunProgram(Sub(f)
+                       ' Once visible, the picture box raises Invalidated for each image that Convert puts in it.
+                       f.PictureBox1.Visible = True
+                       AddHandler f.PictureBox1.Invalidated, Sub() If f.PictureBox1.Image IsNot Nothing AndAlso Not shown.Contains(f.PictureBox1.Image) Then shown.Add(f.PictureBox1.Image)
                        AddHandler f.ToolStripStatusLabel1.TextChanged, Sub() status.Add(f.ToolStripStatusLabel1.Text)
                        f.ListBox2.Items.AddRange({Path.Combine(Images, "a.jpg"), Path.Combine(Images, "b.gif")})
                        f.ComboBox1.Text = "AppleiPhone3G"
@@ -90,6 +94,8 @@ Public Class ImageListTests
         Assert.Equal({"mypica.jpg", "mypicb.gif"}, Directory.GetFiles(Output).Select(AddressOf Path.GetFileName).OrderBy(Function(n) n))
         AssertJpeg("mypica.jpg", 480, 360)
         AssertJpeg("mypicb.gif", 160, 480)
+        ' Both sources and the first result are disposed; only the last result stays shown.
+        Assert.Equal({True, True, True, False}, shown.Select(AddressOf Disposed))
     End Sub
 
     <Fact>
@@ -137,6 +143,14 @@ Public Class ImageListTests
             bmp.Save(Path.Combine(Images, name), format)
         End Using
     End Sub
+
+    Private Shared Function Disposed(ByVal img As Image) As Boolean
+        Try
+            Return img.Width < 0
+        Catch ex As ArgumentException
+            Return True
+        End Try
+    End Function
 
     Private Sub AssertJpeg(ByVal name As String, ByVal width As Integer, ByVal height As Integer)
         Using img = Image.FromFile(Path.Combine(Output, name))

@@ -378,7 +378,7 @@ Public Class Form1
         Dim utf8Decoder As New System.Text.UTF8Encoding
         Return utf8Decoder.GetString(decryptedBytes)
     End Function
-    Function WaterMark()
+    Sub WaterMark()
         Dim Owner As String = "Sample Owner"
         Dim Address As String = "100 Example Street"
         Dim City As String = "Sampleville"
@@ -386,7 +386,7 @@ Public Class Form1
         Dim Zip As String = "00000"
 
         MessageBox.Show("WaterMark: " & Owner & ", " & Address & ", " & City & ", " & State & ", " & Zip)
-    End Function
+    End Sub
 
     Private Sub BuyFullVersionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuyFullVersionToolStripMenuItem.Click
         BuyLicense.ShowDialog()

@@ -225,14 +225,12 @@ Public Class Form1
         Dim prefixCheck As String
         Dim j As Integer
         Dim g As Integer
-        Dim i2 As Integer
 
         strOutputPath = TextBox2.Text & Path.DirectorySeparatorChar
         percent = 100
         prefix = TextBox1.Text
         prefixCheck = "!@#$%^&*()?><~`+=|/.',{}[];:-%_20"
-        i2 = Len(prefixCheck)
-        For g = 0 To i2
+        For g = 0 To Len(prefixCheck)
             prefix = Replace(prefix, Mid(prefixCheck, g + 1, 1), "")
         Next
 
@@ -252,7 +250,7 @@ Public Class Form1
         For j = 0 To ListBox2.Items.Count - 1
             ToolStripProgressBar1.PerformStep()
             strFileName = CType(ListBox2.Items.Item(j), String)
-            strFileName = strOutputPath & prefix & strFileName.Substring(InStrRev(strFileName, Path.DirectorySeparatorChar).ToString)
+            strFileName = strOutputPath & prefix & strFileName.Substring(InStrRev(strFileName, Path.DirectorySeparatorChar))
             If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = System.Drawing.Bitmap.FromFile(CType(ListBox2.Items.Item(j), String))
             If PictureBox1.Image.Width > PictureBox1.Image.Height Then

@@ -220,14 +220,14 @@ Public Class Form1
         Dim newWidth As Integer
         Dim newHeight As Integer
         Dim ratio As Decimal
-        Dim percent As Integer
+        Dim screenSize As Integer
         Dim prefix As String
         Dim prefixCheck As String
         Dim j As Integer
         Dim g As Integer
 
         strOutputPath = TextBox2.Text & Path.DirectorySeparatorChar
-        percent = 100
+        screenSize = 100
         prefix = TextBox1.Text
         prefixCheck = "!@#$%^&*()?><~`+=|/.',{}[];:-%_20"
         For g = 0 To Len(prefixCheck)
@@ -243,7 +243,7 @@ Public Class Form1
 
         For i = 0 To DeviceList.GetUpperBound(0)
             If ComboBox1.Text = DeviceList(i, 0) Then
-                percent = DeviceList(i, 1)
+                screenSize = DeviceList(i, 1)
             End If
         Next i
 
@@ -254,9 +254,9 @@ Public Class Form1
             If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = System.Drawing.Bitmap.FromFile(CType(ListBox2.Items.Item(j), String))
             If PictureBox1.Image.Width > PictureBox1.Image.Height Then
-                ratio = PictureBox1.Image.Width / percent
+                ratio = PictureBox1.Image.Width / screenSize
             Else
-                ratio = PictureBox1.Image.Height / percent
+                ratio = PictureBox1.Image.Height / screenSize
             End If
             newWidth = Convert.ToInt32(PictureBox1.Image.Width / ratio)
             newHeight = Convert.ToInt32(PictureBox1.Image.Height / ratio)
